@@ -210,7 +210,7 @@ Partial Public Module Entity
     ''' <summary>
     ''' Restores a trashed record by clearing IsTrashed, and logs it as UnDelete.
     ''' </summary>
-    Friend Sub UnTrash(ByVal Id As Integer, Optional ByVal CommandConnection As CommandConnection = Nothing)
+    Public Sub UnTrash(ByVal Id As Integer, Optional ByVal CommandConnection As CommandConnection = Nothing)
         Security.HavePermission(Setting.Common.EntityName, Security.PermitionType.Add)
 
         Dim AddTransaction As Boolean = False
@@ -238,7 +238,7 @@ Partial Public Module Entity
     ''' <summary>
     ''' Hard delete of the record row by Id. No history entry is written here.
     ''' </summary>
-    Friend Sub Delete(ByVal Id As Integer, Optional ByVal CommandConnection As CommandConnection = Nothing)
+    Public Sub Delete(ByVal Id As Integer, Optional ByVal CommandConnection As CommandConnection = Nothing)
         Security.HavePermission(Setting.Common.EntityName, Security.PermitionType.Add)
 
         Dim AddTransaction As Boolean = False
@@ -584,7 +584,7 @@ Partial Public Module Entity
     ''' Today's birthdays among records that are not trashed, matched on day and month only, so the
     ''' birth year is ignored.
     ''' </summary>
-    Friend Function DeadlineGetList(Optional ByVal CommandConnection As CommandConnection = Nothing) As DataPLAN_SDK.Data.Common.DeadlineDataTable
+    Public Function DeadlineGetList(Optional ByVal CommandConnection As CommandConnection = Nothing) As DataPLAN_SDK.Data.Common.DeadlineDataTable
         Dim DT As New DataPLAN_SDK.Data.Common.DeadlineDataTable
         Dim AddTransaction As Boolean = False
         Try
