@@ -12,7 +12,8 @@ Namespace DataPLAN_SDK.Rules
 
         <MethodImpl(MethodImplOptions.NoInlining)>
         Public Sub Preview(parent As String, entity As String, reportFile As String, dataSources As List(Of xPlanToolkit.Windows.Form.Report.DataSourceObject), title As String, mdiParent As Form, params As Object)
-            Dim folder As String = Path.GetDirectoryName(Assembly.GetCallingAssembly().Location)
+            ' CodeBase is where the library was loaded from, also when a runner shadow-copies it.
+            Dim folder As String = Path.GetDirectoryName(New Uri(Assembly.GetCallingAssembly().CodeBase).LocalPath)
             If String.IsNullOrEmpty(folder) Then folder = AppDomain.CurrentDomain.BaseDirectory
             Dim file As String = Path.Combine(folder, reportFile)
             If Not IO.File.Exists(file) Then Throw New FileNotFoundException("Report non trovato: " & file, file)

@@ -19,11 +19,11 @@ Public Class frmEntity
     ''' </summary>
     Public Property DoubleClickModify() As Boolean
     ''' <summary>
-    ''' The selected record; after the dialog is disposed, the one selected when it closed.
+    ''' The selected record; once the dialog is closed, the one selected when it closed.
     ''' </summary>
     Public ReadOnly Property Id() As Integer
         Get
-            If Not Me.IsDisposed Then m_Id = Me.Riepilog1.TreePeople1.SelectedValue
+            If Me.Visible Then m_Id = Me.Riepilog1.TreePeople1.SelectedValue
             Return m_Id
         End Get
     End Property
@@ -32,7 +32,7 @@ Public Class frmEntity
         Me.DialogResult = DialogResult.OK
         Me.Close()
     End Sub
-    Private Sub frmEntity_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub frmEntity_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         m_Id = Me.Riepilog1.TreePeople1.SelectedValue
     End Sub
     Private Sub tv_NodeMouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeNodeMouseClickEventArgs)
