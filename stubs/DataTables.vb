@@ -48,60 +48,6 @@ Namespace DataPLAN_SDK.Data.Common
         Friend Sub New(builder As DataRowBuilder)
             MyBase.New(builder)
         End Sub
-
-        Public Property Id As Long
-            Get
-                Return CType(Me("Id"), Long)
-            End Get
-            Set(value As Long)
-                Me("Id") = value
-            End Set
-        End Property
-
-        Public Property NameComplete As String
-            Get
-                Return CType(Me("NameComplete"), String)
-            End Get
-            Set(value As String)
-                Me("NameComplete") = value
-            End Set
-        End Property
-
-        Public Property EntityName As String
-            Get
-                Return CType(Me("EntityName"), String)
-            End Get
-            Set(value As String)
-                Me("EntityName") = value
-            End Set
-        End Property
-
-        Public Property EntityDescription As String
-            Get
-                Return CType(Me("EntityDescription"), String)
-            End Get
-            Set(value As String)
-                Me("EntityDescription") = value
-            End Set
-        End Property
-
-        Public Property SubEntityType As Integer
-            Get
-                Return CType(Me("SubEntityType"), Integer)
-            End Get
-            Set(value As Integer)
-                Me("SubEntityType") = value
-            End Set
-        End Property
-
-        Public Property SubEntityDescription As String
-            Get
-                Return CType(Me("SubEntityDescription"), String)
-            End Get
-            Set(value As String)
-                Me("SubEntityDescription") = value
-            End Set
-        End Property
     End Class
 
     Public Class DeadlineDataTable
@@ -145,87 +91,6 @@ Namespace DataPLAN_SDK.Data.Common
         Friend Sub New(builder As DataRowBuilder)
             MyBase.New(builder)
         End Sub
-
-        Public Property Id As Long
-            Get
-                Return CType(Me("Id"), Long)
-            End Get
-            Set(value As Long)
-                Me("Id") = value
-            End Set
-        End Property
-
-        Public Property DeadlineDate As Date
-            Get
-                Return CType(Me("DeadlineDate"), Date)
-            End Get
-            Set(value As Date)
-                Me("DeadlineDate") = value
-            End Set
-        End Property
-
-        Public Property EntityInfo As String
-            Get
-                Return CType(Me("EntityInfo"), String)
-            End Get
-            Set(value As String)
-                Me("EntityInfo") = value
-            End Set
-        End Property
-
-        Public Property EntityName As String
-            Get
-                Return CType(Me("EntityName"), String)
-            End Get
-            Set(value As String)
-                Me("EntityName") = value
-            End Set
-        End Property
-
-        Public Property EntityDescription As String
-            Get
-                Return CType(Me("EntityDescription"), String)
-            End Get
-            Set(value As String)
-                Me("EntityDescription") = value
-            End Set
-        End Property
-
-        Public Property SubEntityType As Integer
-            Get
-                Return CType(Me("SubEntityType"), Integer)
-            End Get
-            Set(value As Integer)
-                Me("SubEntityType") = value
-            End Set
-        End Property
-
-        Public Property SubEntityDescription As String
-            Get
-                Return CType(Me("SubEntityDescription"), String)
-            End Get
-            Set(value As String)
-                Me("SubEntityDescription") = value
-            End Set
-        End Property
-
-        Public Property Reason As String
-            Get
-                Return CType(Me("Reason"), String)
-            End Get
-            Set(value As String)
-                Me("Reason") = value
-            End Set
-        End Property
-
-        Public Property Image As System.Drawing.Image
-            Get
-                Return CType(Me("Image"), System.Drawing.Image)
-            End Get
-            Set(value As System.Drawing.Image)
-                Me("Image") = value
-            End Set
-        End Property
     End Class
 
     Public Class Feature_Entity_DefaultDataTable
@@ -267,15 +132,6 @@ Namespace DataPLAN_SDK.Data.Common
             End Get
             Set(value As Long)
                 Me("IdFeature") = value
-            End Set
-        End Property
-
-        Public Property Description As String
-            Get
-                Return CType(Me("Description"), String)
-            End Get
-            Set(value As String)
-                Me("Description") = value
             End Set
         End Property
 
@@ -325,24 +181,6 @@ Namespace DataPLAN_SDK.Data.Common
         Friend Sub New(builder As DataRowBuilder)
             MyBase.New(builder)
         End Sub
-
-        Public Property Id As Long
-            Get
-                Return CType(Me("Id"), Long)
-            End Get
-            Set(value As Long)
-                Me("Id") = value
-            End Set
-        End Property
-
-        Public Property NameComplete As String
-            Get
-                Return CType(Me("NameComplete"), String)
-            End Get
-            Set(value As String)
-                Me("NameComplete") = value
-            End Set
-        End Property
     End Class
 
     Public Class RelationShipDataTable
@@ -372,24 +210,6 @@ Namespace DataPLAN_SDK.Data.Common
         Friend Sub New(builder As DataRowBuilder)
             MyBase.New(builder)
         End Sub
-
-        Public Property RefEntityDescription As String
-            Get
-                Return CType(Me("RefEntityDescription"), String)
-            End Get
-            Set(value As String)
-                Me("RefEntityDescription") = value
-            End Set
-        End Property
-
-        Public Property RefInfo As String
-            Get
-                Return CType(Me("RefInfo"), String)
-            End Get
-            Set(value As String)
-                Me("RefInfo") = value
-            End Set
-        End Property
     End Class
 
     Public Class Entity_DocumentFileDataTable
@@ -430,15 +250,6 @@ Namespace DataPLAN_SDK.Data.Common
         Friend Sub New(builder As DataRowBuilder)
             MyBase.New(builder)
         End Sub
-
-        Public Property IdDocumentFile As Long
-            Get
-                Return CType(Me("IdDocumentFile"), Long)
-            End Get
-            Set(value As Long)
-                Me("IdDocumentFile") = value
-            End Set
-        End Property
 
         Public Property Id As Long
             Get
@@ -538,78 +349,6 @@ Namespace DataPLAN_SDK.Data.Security
             MyBase.New(builder)
         End Sub
 
-        Public Property Id As Long
-            Get
-                Return CType(Me("Id"), Long)
-            End Get
-            Set(value As Long)
-                Me("Id") = value
-            End Set
-        End Property
-
-        Public Property Name As String
-            Get
-                Return CType(Me("Name"), String)
-            End Get
-            Set(value As String)
-                Me("Name") = value
-            End Set
-        End Property
-
-        Public Property EntityName As String
-            Get
-                Return CType(Me("EntityName"), String)
-            End Get
-            Set(value As String)
-                Me("EntityName") = value
-            End Set
-        End Property
-
-        Public Property EntityDescription As String
-            Get
-                Return CType(Me("EntityDescription"), String)
-            End Get
-            Set(value As String)
-                Me("EntityDescription") = value
-            End Set
-        End Property
-
-        Public Property SubEntityType As Integer
-            Get
-                Return CType(Me("SubEntityType"), Integer)
-            End Get
-            Set(value As Integer)
-                Me("SubEntityType") = value
-            End Set
-        End Property
-
-        Public Property SubEntityDescription As String
-            Get
-                Return CType(Me("SubEntityDescription"), String)
-            End Get
-            Set(value As String)
-                Me("SubEntityDescription") = value
-            End Set
-        End Property
-
-        Public Property HistoryUser As String
-            Get
-                Return CType(Me("HistoryUser"), String)
-            End Get
-            Set(value As String)
-                Me("HistoryUser") = value
-            End Set
-        End Property
-
-        Public Property HistoryDate As Date
-            Get
-                Return CType(Me("HistoryDate"), Date)
-            End Get
-            Set(value As Date)
-                Me("HistoryDate") = value
-            End Set
-        End Property
-
         Public Property HistoryIdAction As Short
             Get
                 Return CType(Me("HistoryIdAction"), Short)
@@ -628,23 +367,6 @@ Namespace DataPLAN_SDK.Data.Security
             End Set
         End Property
 
-        Public Property IsTrashed As Boolean
-            Get
-                Return CType(Me("IsTrashed"), Boolean)
-            End Get
-            Set(value As Boolean)
-                Me("IsTrashed") = value
-            End Set
-        End Property
-
-        Public Property Image As System.Drawing.Image
-            Get
-                Return CType(Me("Image"), System.Drawing.Image)
-            End Get
-            Set(value As System.Drawing.Image)
-                Me("Image") = value
-            End Set
-        End Property
     End Class
 
 End Namespace

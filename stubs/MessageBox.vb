@@ -38,21 +38,13 @@ Namespace xPlanToolkit.Windows.Form.MessageBox
             layout.SetColumnSpan(pnlButtons, 2)
             Controls.Add(layout)
 
-            Select Case buttons
-                Case MessageBoxButtons.YesNo
-                    AcceptButton = AddButton("btnYes", "Sì", DialogResult.Yes)
-                    CancelButton = AddButton("btnNo", "No", DialogResult.No)
-                Case MessageBoxButtons.YesNoCancel
-                    AcceptButton = AddButton("btnYes", "Sì", DialogResult.Yes)
-                    AddButton("btnNo", "No", DialogResult.No)
-                    CancelButton = AddButton("btnCancel", "Annulla", DialogResult.Cancel)
-                Case MessageBoxButtons.OKCancel
-                    AcceptButton = AddButton("btnOK", "OK", DialogResult.OK)
-                    CancelButton = AddButton("btnCancel", "Annulla", DialogResult.Cancel)
-                Case Else
-                    AcceptButton = AddButton("btnOK", "OK", DialogResult.OK)
-                    CancelButton = AcceptButton
-            End Select
+            If buttons = MessageBoxButtons.YesNo Then
+                AcceptButton = AddButton("btnYes", "Sì", DialogResult.Yes)
+                CancelButton = AddButton("btnNo", "No", DialogResult.No)
+            Else
+                AcceptButton = AddButton("btnOK", "OK", DialogResult.OK)
+                CancelButton = AcceptButton
+            End If
         End Sub
 
         ' Buttons flow right to left, so they are added in reverse to read left to right.

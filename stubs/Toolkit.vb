@@ -92,8 +92,6 @@ Namespace xPlanToolkit.Drawing.Format
     Public Class Common
         Public Enum Value
             Text
-            Number
-            [Date]
         End Enum
     End Class
 End Namespace
