@@ -209,6 +209,10 @@ Public Class EntitySingle
         Next
         BlankNullTexts(Me.DT_EC)
         BlankNullTexts(Me.DT_Feature)
+        ' A contact row left with every field empty is not a contact.
+        For Each row As People.Entity_ContactRow In Me.DT_EC.Select()
+            If (row.Name & row.Phone & row.Email & row.Fax & row.NoteExtra).Trim = String.Empty Then row.Delete()
+        Next
     End Sub
     ''' <summary>
     ''' Copies the fields into the loaded row; columns not shown keep their loaded values.
