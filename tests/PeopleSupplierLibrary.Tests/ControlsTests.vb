@@ -146,7 +146,7 @@ Public Class ControlsTests
     <Fact>
     Public Sub ComboLink_OpensTheRegister_WhereAPersonAddedIsChosen()
         AddRecord("Luigi")
-        Using combo As New ComboPeople, f = Host(combo)
+        Using combo As New ComboPeople With {.InsertRowEmpty = True}, f = Host(combo)
             TestArchive.WhileModal(Function(dlg)
                                        Dim register = TryCast(dlg, frmEntity)
                                        If register Is Nothing Then Return False
@@ -157,8 +157,35 @@ Public Class ControlsTests
                                    End Function,
                                    Sub() GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(combo.btn, {New LinkLabelLinkClickedEventArgs(combo.btn.Links(0))}))
 
+            Assert.Equal({"", "Luigi", "Rossi Mario"}, CType(combo.cmb.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) CStr(r("NameComplete"))).ToArray)
             Assert.Equal("Rossi Mario", combo.SelectedName)
             Assert.Equal(Rules.Entity.GetList(" WHERE Name = 'Mario'").Rows(0)("Id"), CLng(combo.SelectedValue))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Register_DoubleClickChoosesOrOpensTheRecord()
+        Dim id = AddRecord("Mario")
+        Dim doubleClick = Sub(register As frmEntity)
+                              Dim node = register.Riepilog1.TreePeople1.tv.Nodes(0).Nodes(0)
+                              GetType(TreeView).GetMethod("OnNodeMouseDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(register.Riepilog1.TreePeople1.tv, {New TreeNodeMouseClickEventArgs(node, MouseButtons.Left, 2, 0, 0)})
+                          End Sub
+        Using register As New frmEntity With {.DoubleClickModify = True}
+            register.Show()
+            TestArchive.WhileModal(Function(dlg)
+                                       Dim one = TryCast(dlg, frmEntity_Single)
+                                       If one Is Nothing Then Return False
+                                       one.EntitySingle1.txtLastName.Text = "Bianchi"
+                                       one.EntitySingle1.btnSave.PerformClick()
+                                       Return True
+                                   End Function, Sub() doubleClick(register))
+            Assert.Equal("Bianchi Mario", register.Riepilog1.TreePeople1.SelectedName)
+            Assert.True(register.Visible)
+
+            register.DoubleClickModify = False
+            doubleClick(register)
+            Assert.Equal(DialogResult.OK, register.DialogResult)
+            Assert.Equal(id, register.Id)
         End Using
     End Sub
 

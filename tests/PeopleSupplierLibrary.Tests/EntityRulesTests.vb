@@ -155,6 +155,8 @@ Public Class EntityRulesTests
         Dim DT = Record("Mario Rossi", "RSSMRA")
         DT.Rows(0)("AddressComplete") = "Via Roma 1, Milano"
         DT.Rows(0)("PhoneFax") = "02 555 123"
+        DT.Rows(0)("DateBirth") = New Date(1980, 5, 17)
+        DT.Rows(0)("IdBank") = 7
         Rules.Entity.AddNew(DT, Contacts(), Features("Fornitore", "paga sempre puntuale"))
         Add("Luigi Verdi", "Cliente", "ritardi")
 
@@ -168,6 +170,8 @@ Public Class EntityRulesTests
         Assert.Equal({"Mario Rossi"}, search(Sub(f) f.FiscalCode = "RSSMRA"))
         Assert.Empty(search(Sub(f) f.FiscalCode = "RSSM"))
         Assert.Equal({"Mario Rossi"}, search(Sub(f) f.Phone = "555"))
+        Assert.Equal({"Mario Rossi"}, search(Sub(f) f.DateBirth = New Date(1980, 5, 17).ToShortDateString))
+        Assert.Equal({"Mario Rossi"}, search(Sub(f) f.IdBank = "7"))
         Assert.Equal({"Mario Rossi"}, search(Sub(f) f.Feature.Select("IdFeature=1")(0)("FeatureValue") = "puntuale"))
         Assert.Equal({"Luigi Verdi"}, search(Sub(f) f.Feature.Select("IdFeature=2")(0)("FeatureValue") = "Cliente"))
         Assert.Empty(search(Sub(f) f.Feature.Select("IdFeature=2")(0)("FeatureValue") = "Clien"))
