@@ -63,6 +63,18 @@ Namespace DataPLAN_SDK.Rules
             Return DT
         End Function
 
+        ' The stand-in's own reads when the caller hands no connection: one of their own, committed and closed.
+        Friend Function cmdSelectOwn(DT As DataTable, sql As String, ParamArray values() As Object) As DataTable
+            Dim cc As New CommandConnection("Data Source=" & ArchivePath)
+            Try
+                cmdSelect(DT, sql, cc, values)
+                cc.Transaction.Commit()
+            Finally
+                cc.Connection.Close()
+            End Try
+            Return DT
+        End Function
+
         ''' <summary>Inserts every row not deleted; with ReturnId the AutoIncrement column is left to the database.</summary>
         Public Function cmdInsert(DT As DataTable, cc As CommandConnection, ReturnId As Boolean) As Long
             Dim id As Long = 0

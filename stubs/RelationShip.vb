@@ -10,14 +10,7 @@ Namespace DataPLAN_SDK.Rules.Common
         ''' <summary>The records of other entities that refer to record id of entityName/subType.</summary>
         Public Shared Function Check(entityName As String, subType As Integer, id As Long) As RelationShipDataTable
             Dim DT As New RelationShipDataTable
-            Dim cc As New CommandConnection("Data Source=" & ArchivePath)
-            Try
-                cmdSelect(DT, "SELECT RefEntityDescription, RefInfo FROM RelationShip WHERE EntityName = @p0 AND SubEntityType = @p1 AND IdEntity = @p2 ORDER BY RefEntityDescription, RefInfo", cc, entityName, subType, id)
-                cc.Transaction.Commit()
-            Finally
-                cc.Connection.Close()
-            End Try
-            Return DT
+            Return CType(cmdSelectOwn(DT, "SELECT RefEntityDescription, RefInfo FROM RelationShip WHERE EntityName = @p0 AND SubEntityType = @p1 AND IdEntity = @p2 ORDER BY RefEntityDescription, RefInfo", entityName, subType, id), RelationShipDataTable)
         End Function
 
         ''' <summary>Lists the rows of dt in a modal form; OK goes ahead, Annulla returns Cancel.</summary>

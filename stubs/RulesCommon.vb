@@ -11,28 +11,14 @@ Namespace DataPLAN_SDK.Rules.Common
             Dim DT As New Feature_Entity_DefaultDataTable
             Dim sql As String = "SELECT IdFeature, Description, IdType FROM Feature_Entity_Default WHERE EntityName = @p0 ORDER BY IdFeature"
             If cc IsNot Nothing Then Return CType(cmdSelect(DT, sql, cc, entityName), Feature_Entity_DefaultDataTable)
-            cc = New CommandConnection("Data Source=" & ArchivePath)
-            Try
-                cmdSelect(DT, sql, cc, entityName)
-                cc.Transaction.Commit()
-            Finally
-                cc.Connection.Close()
-            End Try
-            Return DT
+            Return CType(cmdSelectOwn(DT, sql, entityName), Feature_Entity_DefaultDataTable)
         End Function
     End Class
 
     Public NotInheritable Class Common_DataPLAN_Bank
         Public Shared Function GetList() As Common_DataPLAN_BankDataTable
             Dim DT As New Common_DataPLAN_BankDataTable
-            Dim cc As New CommandConnection("Data Source=" & ArchivePath)
-            Try
-                cmdSelect(DT, "SELECT Id, NameComplete FROM Common_DataPLAN_Bank ORDER BY NameComplete", cc)
-                cc.Transaction.Commit()
-            Finally
-                cc.Connection.Close()
-            End Try
-            Return DT
+            Return CType(cmdSelectOwn(DT, "SELECT Id, NameComplete FROM Common_DataPLAN_Bank ORDER BY NameComplete"), Common_DataPLAN_BankDataTable)
         End Function
     End Class
 
