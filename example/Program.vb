@@ -24,7 +24,8 @@ Public Module Program
 
         Application.EnableVisualStyles()
         Dim frm As New Form With {.Text = "Anagrafica", .Width = 1000, .Height = 650}
-        Dim combo As New ComboPeople With {.Dock = DockStyle.Top, .InsertRowEmpty = True}
+        ' Mono draws no right-aligned link, so the combo's "Nome:" link is set to the left.
+        Dim combo As New ComboPeople With {.Dock = DockStyle.Top, .InsertRowEmpty = True, .BtnTextAlign = System.Drawing.ContentAlignment.MiddleLeft}
         frm.Controls.Add(New Riepilog())
         frm.Controls.Add(combo)
         Application.Run(frm)

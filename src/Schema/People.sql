@@ -1,9 +1,10 @@
 -- The library's own tables, columns named as the captions of the People data set
--- (and of DataPLAN_SDK's Entity_DocumentFile). Dates are kept as text.
+-- (and of DataPLAN_SDK's Entity_DocumentFile). Dates are kept as text; names and codes compare
+-- without regard to case, as in the host's archive.
 CREATE TABLE Entity (
     Id INTEGER PRIMARY KEY,
     Title TEXT, Name TEXT, SecondName TEXT, LastName TEXT, TitleStrange TEXT,
-    NameComplete TEXT, Firm TEXT, DateBirth TEXT, FiscalCode TEXT, PIVA TEXT,
+    NameComplete TEXT COLLATE NOCASE, Firm TEXT, DateBirth TEXT, FiscalCode TEXT COLLATE NOCASE, PIVA TEXT COLLATE NOCASE,
     AddressName TEXT, AddressNumber TEXT, AddressCode TEXT, AddressCity TEXT,
     AddressProvince TEXT, AddressCountry TEXT, AddressComplete TEXT,
     PhoneHome TEXT, PhoneOffice TEXT, PhoneMobile TEXT, PhoneFax TEXT,

@@ -159,6 +159,7 @@ Public Class EntityRulesTests
         DT.Rows(0)("IdBank") = 7
         Rules.Entity.AddNew(DT, Contacts(), Features("Fornitore", "paga sempre puntuale"))
         Add("Luigi Verdi", "Cliente", "ritardi")
+        Add("luisa Neri")
 
         Dim search = Function(fill As Action(Of Rules.Entity.SearchFilter))
                          Dim f As New Rules.Entity.SearchFilter
@@ -175,6 +176,9 @@ Public Class EntityRulesTests
         Assert.Equal({"Mario Rossi"}, search(Sub(f) f.Feature.Select("IdFeature=1")(0)("FeatureValue") = "puntuale"))
         Assert.Equal({"Luigi Verdi"}, search(Sub(f) f.Feature.Select("IdFeature=2")(0)("FeatureValue") = "Cliente"))
         Assert.Empty(search(Sub(f) f.Feature.Select("IdFeature=2")(0)("FeatureValue") = "Clien"))
+        ' The archive compares names and codes without regard to case.
+        Assert.Equal({"Luigi Verdi", "luisa Neri", "Mario Rossi"}, search(Sub(f) f.Name = ""))
+        Assert.True(Rules.Entity.IsFiscalCodePresent("rssmra", 0))
     End Sub
 
     <Fact>
