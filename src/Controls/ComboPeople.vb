@@ -120,7 +120,7 @@ Public Class ComboPeople
             End If
 
         Catch ex As Exception
-
+            Windows.Form.MessageBox.Dialog.Show(ex)
         End Try
 
     End Sub
@@ -150,7 +150,7 @@ Public Class ComboPeople
                 ComboBox.FindByValue(cmb, frm.Id)
 
             End If
-            frm = Nothing
+            frm.Dispose()
 
         Catch ex As Exception
             Windows.Form.MessageBox.Dialog.Show(ex)

@@ -36,7 +36,7 @@ Public Class EntitySingle
             {t.PhoneFaxColumn.ColumnName, Me.txtPhoneFax}, {t.EmailColumn.ColumnName, Me.txtEmail},
             {t.WebColumn.ColumnName, Me.txtWeb}}
 
-        ' Like TreePeople.Fill, a missing archive (e.g. in the designer) leaves the panel empty.
+        ' Like TreePeople.Fill, a failure (e.g. a missing archive) leaves the panel empty and is shown.
         Try
             Dim dt_Bank As Common_DataPLAN_BankDataTable = DataPLAN_SDK.Rules.Common.Common_DataPLAN_Bank.GetList()
             xPlanToolkit.Common.DataTable.Utility.InsertRowEmpty(dt_Bank, dt_Bank.IdColumn.Caption, dt_Bank.NameCompleteColumn.Caption)
@@ -45,7 +45,7 @@ Public Class EntitySingle
             Me.cmbBank.DataSource = dt_Bank
             Me.ID = 0
         Catch ex As Exception
-
+            xPlanToolkit.Windows.Form.MessageBox.Dialog.Show(ex)
         End Try
     End Sub
     ''' <summary>

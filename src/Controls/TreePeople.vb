@@ -126,7 +126,9 @@ Public Class TreePeople
                 End If
             End If
         Catch ex As Exception
-
+            ' The tree keeps what was filled before the failure, and is drawn again.
+            Me.tv.EndUpdate()
+            xPlanToolkit.Windows.Form.MessageBox.Dialog.Show(ex)
         End Try
     End Sub
 #End Region
@@ -180,7 +182,10 @@ Public Class TreePeople
                 Dim tn As TreeNode = Me.tv.SelectedNode
                 Dim l As Integer = tn.Level
                 If l = 1 Then
-                    Rules.Entity.ShowEntity(tn.Tag)
+                    If Rules.Entity.ShowEntity(tn.Tag) = Windows.Forms.DialogResult.OK Then
+                        Me.Fill()
+                        Me.SelectedValue = tn.Tag
+                    End If
                 End If
             End If
 
@@ -223,11 +228,14 @@ Public Class TreePeople
                     Dim tnn() As TreeNode = Me.tv.Nodes.Find(Id, True)
                     If tnn.Length > 0 Then Me.tv.SelectedNode = tnn(0)
                 Case EntitySingle.SaveAction.Update
-                    ' Update only rewrites the selected node's text, and the node stays in its
-                    ' current letter group.
+                    ' Update only rewrites the selected contact's text (on a letter, its first
+                    ' contact's, as SelectedValue reads it), and the node stays in its current
+                    ' letter group.
                     If Id = Me.SelectedValue Then
                         Dim tableRowStore As Data.People.EntityDataTable = Rules.Entity.GetSingle(Id, Nothing)
-                        Me.tv.SelectedNode.Text = tableRowStore.Rows(0).Item(tableRowStore.NameCompleteColumn)
+                        Dim tn As TreeNode = Me.tv.SelectedNode
+                        If tn.Level = 0 Then tn = tn.Nodes(0)
+                        tn.Text = tableRowStore.Rows(0).Item(tableRowStore.NameCompleteColumn)
                     End If
             End Select
 

@@ -26,8 +26,8 @@ Public Module DocumentFile
             ' The caller owns the whole transaction, so several calls can be grouped into one
             ' unit.
             If IsNothing(CommandConnection) Then
-                NewTransaction = True
                 CommandConnection = New CommandConnection(PeopleSupplierLibrary.Rules.Setting.Archive.StringConnection)
+                NewTransaction = True
             End If
 
             Dim DocumentFileDT As New Entity_DocumentFileDataTable
@@ -73,8 +73,8 @@ Public Module DocumentFile
         Dim NewTransaction As Boolean = False
         Try
             If IsNothing(CommandConnection) Then
-                NewTransaction = True
                 CommandConnection = New CommandConnection(PeopleSupplierLibrary.Rules.Setting.Archive.StringConnection)
+                NewTransaction = True
             End If
 
             ' GetSingle is given the same CommandConnection, so the read runs inside this call's
@@ -113,8 +113,8 @@ Public Module DocumentFile
         Dim NewTransaction As Boolean = False
         Try
             If IsNothing(CommandConnection) Then
-                NewTransaction = True
                 CommandConnection = New CommandConnection(PeopleSupplierLibrary.Rules.Setting.Archive.StringConnection)
+                NewTransaction = True
             End If
 
             Dim DocumentFileDT As New Entity_DocumentFileDataTable
@@ -148,8 +148,8 @@ Public Module DocumentFile
         Dim NewTransaction As Boolean = False
         Try
             If IsNothing(CommandConnection) Then
-                NewTransaction = True
                 CommandConnection = New CommandConnection(PeopleSupplierLibrary.Rules.Setting.Archive.StringConnection)
+                NewTransaction = True
             End If
 
             Dim DocumentDT As New Entity_DocumentFileDataTable
@@ -188,8 +188,8 @@ Public Module DocumentFile
         Dim NewTransaction As Boolean = False
         Try
             If IsNothing(CommandConnection) Then
-                NewTransaction = True
                 CommandConnection = New CommandConnection(PeopleSupplierLibrary.Rules.Setting.Archive.StringConnection)
+                NewTransaction = True
             End If
 
             Dim DocumentDT As New Entity_DocumentFileDataTable

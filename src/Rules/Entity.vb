@@ -66,13 +66,13 @@ Partial Public Module Entity
 
         ' The duplicate checks leave out the record's own Id and trashed records. If the lookup
         ' itself fails, it counts as a duplicate, so the user is still asked.
-        result = IsPIvaPresent(row(DT.PIVAColumn), row(DT.IdColumn))
+        result = row(DT.PIVAColumn) <> String.Empty AndAlso IsPIvaPresent(row(DT.PIVAColumn), row(DT.IdColumn))
         If result Then
             result = xPlanToolkit.Windows.Form.MessageBox.Dialog.Show("Partita IVA già presente, procedere comunque?", "Codice fiscale mancante...", MessageBoxButtons.YesNo, xPlanToolkit.Windows.Form.MessageBox.Dialog.Icon.Warning) = DialogResult.No
             If result Then Throw New Exception("Operazione interrotta dall'utente.")
         End If
 
-        result = IsFiscalCodePresent(row(DT.FiscalCodeColumn), row(DT.IdColumn))
+        result = row(DT.FiscalCodeColumn) <> String.Empty AndAlso IsFiscalCodePresent(row(DT.FiscalCodeColumn), row(DT.IdColumn))
         If result Then
             result = xPlanToolkit.Windows.Form.MessageBox.Dialog.Show("Codice fiscale già presente, procedere comunque?", "Codice fiscale mancante...", MessageBoxButtons.YesNo, xPlanToolkit.Windows.Form.MessageBox.Dialog.Icon.Warning) = DialogResult.No
             If result Then Throw New Exception("Operazione interrotta dall'utente.")
@@ -99,8 +99,8 @@ Partial Public Module Entity
         Dim id As Long
         Try
             If IsNothing(CommandConnection) Then
-                AddTransaction = True
                 CommandConnection = New CommandConnection(Setting.Archive.StringConnection)
+                AddTransaction = True
             End If
             id = cmdInsert(DT, CommandConnection, True)
             ' The new Id goes into the row before AddHistory, so the history entry refers to the
@@ -135,8 +135,8 @@ Partial Public Module Entity
         Dim AddTransaction As Boolean = False
         Try
             If IsNothing(CommandConnection) Then
-                AddTransaction = True
                 CommandConnection = New CommandConnection(Setting.Archive.StringConnection)
+                AddTransaction = True
             End If
             Dim id As Long = DT_M.Rows(0)(DT_M.IdColumn)
             Dim DT As New People.EntityDataTable
@@ -180,8 +180,8 @@ Partial Public Module Entity
         Dim AddTransaction As Boolean = False
         Try
             If IsNothing(CommandConnection) Then
-                AddTransaction = True
                 CommandConnection = New CommandConnection(Setting.Archive.StringConnection)
+                AddTransaction = True
             End If
 
             Dim DT As New People.EntityDataTable
@@ -217,8 +217,8 @@ Partial Public Module Entity
         Try
 
             If IsNothing(CommandConnection) Then
-                AddTransaction = True
                 CommandConnection = New CommandConnection(Setting.Archive.StringConnection)
+                AddTransaction = True
             End If
 
             Dim DT As New People.EntityDataTable
@@ -244,8 +244,8 @@ Partial Public Module Entity
         Dim AddTransaction As Boolean = False
         Try
             If IsNothing(CommandConnection) Then
-                AddTransaction = True
                 CommandConnection = New CommandConnection(Setting.Archive.StringConnection)
+                AddTransaction = True
             End If
 
             Dim DT As New People.EntityDataTable
@@ -415,8 +415,8 @@ Partial Public Module Entity
         Dim DT As People.EntityDataTable = Nothing
         Try
             If IsNothing(CommandConnection) Then
-                AddTransaction = True
                 CommandConnection = New CommandConnection(Setting.Archive.StringConnection)
+                AddTransaction = True
             End If
             Dim Condition As String
             DT = New People.EntityDataTable
@@ -505,8 +505,8 @@ Partial Public Module Entity
         Dim AddTransaction As Boolean = False
         Try
             If IsNothing(CommandConnection) Then
-                AddTransaction = True
                 CommandConnection = New CommandConnection(Setting.Archive.StringConnection)
+                AddTransaction = True
             End If
 
             Dim s As String
@@ -533,8 +533,8 @@ Partial Public Module Entity
         Dim AddTransaction As Boolean = False
         Try
             If IsNothing(CommandConnection) Then
-                AddTransaction = True
                 CommandConnection = New CommandConnection(Setting.Archive.StringConnection)
+                AddTransaction = True
             End If
             Dim DT As New People.EntityDataTable
             Dim result As People.EntityDataTable
@@ -589,8 +589,8 @@ Partial Public Module Entity
         Dim AddTransaction As Boolean = False
         Try
             If IsNothing(CommandConnection) Then
-                AddTransaction = True
                 CommandConnection = New CommandConnection(Setting.Archive.StringConnection)
+                AddTransaction = True
             End If
 
             Dim s As String

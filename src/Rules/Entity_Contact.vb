@@ -14,8 +14,8 @@ Public Module Entity_Contact
         Dim AddTransaction As Boolean = False
         Try
             If IsNothing(CommandConnection) Then
-                AddTransaction = True
                 CommandConnection = New CommandConnection(Setting.Archive.StringConnection)
+                AddTransaction = True
             End If
             Dim DT As New People.Entity_ContactDataTable
             Dim row As People.Entity_ContactRow = DT.NewEntity_ContactRow
@@ -42,8 +42,8 @@ Public Module Entity_Contact
         Dim AddTransaction As Boolean = False
         Try
             If IsNothing(CommandConnection) Then
-                AddTransaction = True
                 CommandConnection = New CommandConnection(Setting.Archive.StringConnection)
+                AddTransaction = True
             End If
             Dim DT As New People.Entity_ContactDataTable
             cmdDelete(DT.TableName, " WHERE " & DT.IdColumn.Caption & " = @p0", CommandConnection, IdEntity)
@@ -61,8 +61,8 @@ Public Module Entity_Contact
         Dim AddTransaction As Boolean = False
         Try
             If IsNothing(CommandConnection) Then
-                AddTransaction = True
                 CommandConnection = New CommandConnection(Setting.Archive.StringConnection)
+                AddTransaction = True
             End If
             Dim DT As New People.Entity_ContactDataTable
             cmdSelect(DT, "SELECT * FROM " & DT.TableName & " WHERE " & DT.IdColumn.Caption & " = @p0 ORDER BY " & DT.IdContactColumn.Caption, CommandConnection, IdEntity)

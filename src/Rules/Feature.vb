@@ -15,8 +15,8 @@ Public Module Feature
         Dim AddTransaction As Boolean = False
         Try
             If IsNothing(CommandConnection) Then
-                AddTransaction = True
                 CommandConnection = New CommandConnection(Setting.Archive.StringConnection)
+                AddTransaction = True
             End If
             Dim DT As New People.FeatureDataTable
             DT.AddFeatureRow(IdEntity, IdFeature, FeatureValue)
@@ -35,8 +35,8 @@ Public Module Feature
         Dim AddTransaction As Boolean = False
         Try
             If IsNothing(CommandConnection) Then
-                AddTransaction = True
                 CommandConnection = New CommandConnection(Setting.Archive.StringConnection)
+                AddTransaction = True
             End If
             Dim DT As New People.FeatureDataTable
             cmdDelete(DT.TableName, " WHERE " & DT.IdColumn.Caption & " = @p0", CommandConnection, IdEntity)
@@ -58,8 +58,8 @@ Public Module Feature
         Dim AddTransaction As Boolean = False
         Try
             If IsNothing(CommandConnection) Then
-                AddTransaction = True
                 CommandConnection = New CommandConnection(Setting.Archive.StringConnection)
+                AddTransaction = True
             End If
             Dim DT As Feature_Entity_DefaultDataTable = DataPLAN_SDK.Rules.Common.Feature_Entity_Default.GetList(Setting.Common.EntityName, CommandConnection)
             Dim DT_V As New People.FeatureDataTable

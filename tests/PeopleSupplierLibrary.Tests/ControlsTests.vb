@@ -55,6 +55,13 @@ Public Class ControlsTests
             r.EntitySingle1.btnSave.PerformClick()
             Assert.Equal("Rossi Marco", r.TreePeople1.tv.SelectedNode.Text)
             Assert.Equal({"Rossi Marco"}, Stored())
+
+            ' With the letter selected the panel keeps the person; saving renames the person.
+            r.TreePeople1.tv.SelectedNode = node.Parent
+            r.EntitySingle1.txtName.Text = "Luca"
+            r.EntitySingle1.btnSave.PerformClick()
+            Assert.Equal("R", node.Parent.Text)
+            Assert.Equal("Rossi Luca", node.Text)
         End Using
     End Sub
 
@@ -67,6 +74,22 @@ Public Class ControlsTests
             Assert.Contains(seen, Function(s) s.Contains("almeno il nome o la società"))
             Assert.Empty(r.TreePeople1.tv.Nodes)
             Assert.Empty(Stored())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Tree_AFillThatFailsIsShown_AndTheNextOneIsDrawn()
+        ' A record saved with no complete name makes the fill fail half-way.
+        TestArchive.Exec("INSERT INTO Entity (NameComplete, IsTrashed) VALUES (NULL, 0), ('Mario', 0)")
+        Dim tree As TreePeople = Nothing
+        Dim seen = TestArchive.Answering("btnOK", Sub() tree = New TreePeople)
+        Assert.Single(seen)
+
+        TestArchive.Exec("UPDATE Entity SET NameComplete = 'Anna' WHERE NameComplete IS NULL")
+        Using f = Host(tree)
+            tree.ReQuery()
+            Assert.Equal({"A", "M"}, tree.tv.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).ToArray)
+            Assert.Same(tree.tv.Nodes(0), tree.tv.GetNodeAt(tree.tv.Nodes(0).Bounds.Location))
         End Using
     End Sub
 
