@@ -105,8 +105,7 @@ Public Class ComboPeople
 
             If Not IsNothing(cmb) Then
 
-                Dim dt As New EntityDataTable
-                dt = Rules.Entity.GetList(New Rules.Entity.SearchFilter, Nothing)
+                Dim dt As EntityDataTable = Rules.Entity.GetList(New Rules.Entity.SearchFilter, Nothing)
 
                 If m_InsertRowEmpty Then Global.xPlanToolkit.Common.DataTable.Utility.InsertRowEmpty(dt, dt.IdColumn.Caption, dt.NameCompleteColumn.Caption)
 

@@ -10,7 +10,6 @@ Public Class TreePeople
     ''' </summary>
     Public Sub New()
         ' Chiamata richiesta da Progettazione Windows Form.
-        Me.m_EntitySingle = Nothing
         InitializeComponent()
 
         ' Aggiungere le eventuali istruzioni di inizializzazione dopo la chiamata a InitializeComponent().
@@ -87,8 +86,7 @@ Public Class TreePeople
         Try
             If Not IsNothing(Me.tv) Then
 
-                Dim objDataTable_list As New Data.People.EntityDataTable
-                objDataTable_list = Rules.Entity.GetList(Me.Filter, Nothing)
+                Dim objDataTable_list As Data.People.EntityDataTable = Rules.Entity.GetList(Me.Filter, Nothing)
                 Me.tv.Nodes.Clear()
                 Me.tv.BeginUpdate()
                 With objDataTable_list
@@ -141,8 +139,7 @@ Public Class TreePeople
         Try
             If Not IsNothing(Me.tv.SelectedNode) Then
                 Dim tn As TreeNode = Me.tv.SelectedNode
-                Dim l As Integer = tn.Level
-                If l = 1 Then
+                If tn.Level = 1 Then
                     If Not IsNothing(Me.m_EntitySingle) Then
                         Me.m_EntitySingle.ID = tn.Tag
                     End If
@@ -180,8 +177,7 @@ Public Class TreePeople
         Try
             If Not IsNothing(Me.tv.SelectedNode) Then
                 Dim tn As TreeNode = Me.tv.SelectedNode
-                Dim l As Integer = tn.Level
-                If l = 1 Then
+                If tn.Level = 1 Then
                     If Rules.Entity.ShowEntity(tn.Tag) = Windows.Forms.DialogResult.OK Then
                         Me.Fill()
                         Me.SelectedValue = tn.Tag
@@ -197,8 +193,7 @@ Public Class TreePeople
         Try
             If Not IsNothing(Me.tv.SelectedNode) Then
                 Dim tn As TreeNode = Me.tv.SelectedNode
-                Dim l As Integer = tn.Level
-                If l = 1 Then
+                If tn.Level = 1 Then
                     If Rules.Entity.Trash(tn.Tag, Nothing) = Windows.Forms.DialogResult.OK Then
                         ' Removing the last contact also removes its letter, so no empty group is
                         ' left behind.

@@ -83,8 +83,6 @@ Partial Public Module Entity
         If result Then
             Throw New Exception("E' necessario inserire almeno il nome o la società.")
         End If
-
-        row = Nothing
     End Sub
 
     ''' <summary>
@@ -139,10 +137,9 @@ Partial Public Module Entity
                 AddTransaction = True
             End If
             Dim id As Long = DT_M.Rows(0)(DT_M.IdColumn)
-            Dim DT As New People.EntityDataTable
             ' The stored row is reloaded and the edited values are copied onto it, so cmdModify
             ' runs on a row read from the database.
-            DT = GetSingle(id, CommandConnection)
+            Dim DT As People.EntityDataTable = GetSingle(id, CommandConnection)
             CopyRow(DT_M.Rows(0), DT.Rows(0), DT)
 
 
@@ -184,8 +181,7 @@ Partial Public Module Entity
                 AddTransaction = True
             End If
 
-            Dim DT As New People.EntityDataTable
-            DT = GetSingle(Id, CommandConnection)
+            Dim DT As People.EntityDataTable = GetSingle(Id, CommandConnection)
 
             ' Other entities that refer to this record are listed to the user. The trash goes
             ' ahead unless the user cancels.
@@ -221,8 +217,7 @@ Partial Public Module Entity
                 AddTransaction = True
             End If
 
-            Dim DT As New People.EntityDataTable
-            DT = GetSingle(Id, CommandConnection)
+            Dim DT As People.EntityDataTable = GetSingle(Id, CommandConnection)
             DT.Rows(0)(DT.IsTrashedColumn) = False
             cmdModify(DT, CommandConnection)
             AddHistory(DT, DataPLAN_SDK.Rules.Common.Trash.ActionType.UnDelete, CommandConnection)
@@ -272,10 +267,8 @@ Partial Public Module Entity
             s = "SELECT * FROM " & DT.TableName & " WHERE " & DT.TableName & "." & DT.IdColumn.Caption & "=" & id
             DT = cmdSelect(DT, s, CommandConnection)
 
-            Dim DT_Bank As DataPLAN_SDK.Data.Common.Common_DataPLAN_BankDataTable
-            DT_Bank = New DataPLAN_SDK.Data.Common.Common_DataPLAN_BankDataTable
             ' The bank list is loaded once and looked up in memory for each history row.
-            DT_Bank = DataPLAN_SDK.Rules.Common.Common_DataPLAN_Bank.GetList
+            Dim DT_Bank As DataPLAN_SDK.Data.Common.Common_DataPLAN_BankDataTable = DataPLAN_SDK.Rules.Common.Common_DataPLAN_Bank.GetList
 
             For Each row As People.Entity_HistoryRow In DT
                 row.HistoryAction = DataPLAN_SDK.Rules.Common.Trash.GetActionTypeString(row.HistoryIdAction)
@@ -290,9 +283,8 @@ Partial Public Module Entity
                 End If
             Next
 
-            Dim result As People.Entity_HistoryDataTable = DT
             CommandConnection.Transaction.Commit()
-            Return result
+            Return DT
         Catch ex As Exception
             CommandConnection.Transaction.Rollback()
             Throw ex
@@ -311,7 +303,6 @@ Partial Public Module Entity
 
             Dim s As String
             Dim DT_Result As New DataPLAN_SDK.Data.Security.Security_UserActionDataTable
-            s = String.Empty
             Dim DT As New People.Entity_HistoryDataTable
 
             ' The constant columns shape the rows like those of other entities, so the results can
@@ -335,9 +326,8 @@ Partial Public Module Entity
 
             FillImage(DT_Result, DT_Result.ImageColumn.Caption, My.Resources.users)
 
-            Dim result As DataPLAN_SDK.Data.Security.Security_UserActionDataTable = DT_Result
             CommandConnection.Transaction.Commit()
-            Return result
+            Return DT_Result
 
         Catch ex As Exception
             CommandConnection.Transaction.Rollback()
@@ -461,9 +451,8 @@ Partial Public Module Entity
                         ' Type 5 features match by substring, using the DataTable Like syntax with
                         ' * wildcards. Other types need an exact value, and an empty value skips
                         ' that feature.
-                        Dim VAL As Short = CInt(row_fq.IdType)
                         Dim c_f As String
-                        If VAL = 5 Then
+                        If row_fq.IdType = 5 Then
                             c_f = DT_VP.FeatureValueColumn.Caption & " Like '*" & Replace(row_fq.FeatureValue, "'", "''") & "*'"
                         Else
                             If row_fq.FeatureValue <> String.Empty Then
@@ -537,8 +526,7 @@ Partial Public Module Entity
                 AddTransaction = True
             End If
             Dim DT As New People.EntityDataTable
-            Dim result As People.EntityDataTable
-            result = GetList(" WHERE " & DT.IdColumn.Caption & " = " & Id, CommandConnection)
+            Dim result As People.EntityDataTable = GetList(" WHERE " & DT.IdColumn.Caption & " = " & Id, CommandConnection)
             If AddTransaction Then CommandConnection.Transaction.Commit()
             Return result
         Catch ex As Exception
