@@ -32,6 +32,17 @@ Public Class ControlsTests
         tree.SelectedValue = id
     End Sub
 
+    ''' <summary>The user edits the record dialog's panel and saves.</summary>
+    Private Shared Function SavingSingle(ByVal edit As Action(Of EntitySingle)) As Func(Of Form, Boolean)
+        Return Function(dlg)
+                   Dim one = TryCast(dlg, frmEntity_Single)
+                   If one Is Nothing Then Return False
+                   edit(one.EntitySingle1)
+                   one.EntitySingle1.btnSave.PerformClick()
+                   Return True
+               End Function
+    End Function
+
     Private Shared Function AddRecord(ByVal name As String) As Integer
         Return Rules.Entity.AddNew(EntityRulesTests.Record(name), New People.Entity_ContactDataTable, DataPLAN_SDK.Rules.Common.Feature_Entity_Default.GetList(Rules.Setting.Common.EntityName, Nothing))
     End Function
@@ -195,13 +206,7 @@ Public Class ControlsTests
                           End Sub
         Using register As New frmEntity With {.DoubleClickModify = True}
             register.Show()
-            TestArchive.WhileModal(Function(dlg)
-                                       Dim one = TryCast(dlg, frmEntity_Single)
-                                       If one Is Nothing Then Return False
-                                       one.EntitySingle1.txtLastName.Text = "Bianchi"
-                                       one.EntitySingle1.btnSave.PerformClick()
-                                       Return True
-                                   End Function, Sub() doubleClick(register))
+            TestArchive.WhileModal(SavingSingle(Sub(p) p.txtLastName.Text = "Bianchi"), Sub() doubleClick(register))
             Assert.Equal("Bianchi Mario", register.Riepilog1.TreePeople1.SelectedName)
             Assert.True(register.Visible)
 
@@ -215,13 +220,7 @@ Public Class ControlsTests
     <Fact>
     Public Sub ShowEntity_New_SavedReturnsOK()
         Dim result As DialogResult
-        TestArchive.WhileModal(Function(dlg)
-                                   Dim one = TryCast(dlg, frmEntity_Single)
-                                   If one Is Nothing Then Return False
-                                   Fill(one.EntitySingle1, "Anna", "Neri")
-                                   one.EntitySingle1.btnSave.PerformClick()
-                                   Return True
-                               End Function, Sub() result = Rules.Entity.ShowEntity(0))
+        TestArchive.WhileModal(SavingSingle(Sub(p) Fill(p, "Anna", "Neri")), Sub() result = Rules.Entity.ShowEntity(0))
 
         Assert.Equal(DialogResult.OK, result)
         Assert.Equal({"Neri Anna"}, Stored())
@@ -232,13 +231,7 @@ Public Class ControlsTests
         Dim id = AddRecord("Mario")
         Using tree As New TreePeople, f = Host(tree)
             tree.SelectedValue = id
-            TestArchive.WhileModal(Function(dlg)
-                                       Dim one = TryCast(dlg, frmEntity_Single)
-                                       If one Is Nothing Then Return False
-                                       one.EntitySingle1.txtLastName.Text = "Bianchi"
-                                       one.EntitySingle1.btnSave.PerformClick()
-                                       Return True
-                                   End Function, Sub() tree.btnModify.PerformClick())
+            TestArchive.WhileModal(SavingSingle(Sub(p) p.txtLastName.Text = "Bianchi"), Sub() tree.btnModify.PerformClick())
 
             Assert.Equal({"Bianchi Mario"}, Stored())
         End Using
