@@ -227,10 +227,10 @@ Public Class TreePeople
                     ' contact's, as SelectedValue reads it), and the node stays in its current
                     ' letter group.
                     If Id = Me.SelectedValue Then
-                        Dim tableRowStore As Data.People.EntityDataTable = Rules.Entity.GetSingle(Id, Nothing)
+                        Dim DT As Data.People.EntityDataTable = Rules.Entity.GetSingle(Id, Nothing)
                         Dim tn As TreeNode = Me.tv.SelectedNode
                         If tn.Level = 0 Then tn = tn.Nodes(0)
-                        tn.Text = tableRowStore.Rows(0).Item(tableRowStore.NameCompleteColumn)
+                        tn.Text = DT.Rows(0).Item(DT.NameCompleteColumn)
                     End If
             End Select
 

@@ -402,14 +402,13 @@ Partial Public Module Entity
     Public Function GetList(ByVal filter As SearchFilter, Optional ByVal CommandConnection As CommandConnection = Nothing) As People.EntityDataTable
         Security.HavePermission(Setting.Common.EntityName, Security.PermitionType.Read)
         Dim AddTransaction As Boolean = False
-        Dim DT As People.EntityDataTable = Nothing
+        Dim DT As New People.EntityDataTable
         Try
             If IsNothing(CommandConnection) Then
                 CommandConnection = New CommandConnection(Setting.Archive.StringConnection)
                 AddTransaction = True
             End If
             Dim Condition As String
-            DT = New People.EntityDataTable
 
             Condition = String.Empty
 
@@ -604,7 +603,6 @@ Partial Public Module Entity
     Friend Function ShowEntity(Optional ByVal id As Integer = 0) As DialogResult
         Dim frm As New frmEntity_Single(id)
         ShowEntity = frm.ShowDialog()
-        frm = Nothing
     End Function
 
 #End Region
